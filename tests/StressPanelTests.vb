@@ -11,7 +11,7 @@ Public Class StressPanelTests
     <Fact>
     Public Sub ActualStressFromTheSizeFound_SI()
         Start("SI")
-        Size("500", "3", "100")
+        f.txtStress.Text = "100" ' with the start-up load 500 and SF 3
         Open(f.btnStress, -1)
         Assert.Equal({"16", "156.7", "1,500.0"}, {f.cboD.SelectedItem.ToString(), f.txtRootstress.Text, f.txtLoadstress.Text})
         Dim said = Answer(AddressOf f.btnCalcStress.PerformClick)
