@@ -289,6 +289,7 @@ Public Class frmSaveDialog
         e.Graphics.DrawLine(grayPen, 175, 0, 175, 39)
         e.Graphics.DrawLine(grayPen, 0, 0, 175, 0)
         e.Graphics.DrawLine(grayPen, 0, 39, 175, 39)
+        grayPen.Dispose()
     End Sub
 
 

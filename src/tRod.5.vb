@@ -64,9 +64,8 @@ Partial Public Class tRod
 
         ' The check above keeps S above zero before this division.
         A = 0 + F / S 'Calculate RodSize
-        ' Only one decimal is shown, so a small area such as 0.0042 displays as 0.0 even though
-        ' the exact A is used for sizing.
-        txtRodArea.Text = Format(A, "#,##0.0")
+        ' Four decimals, so a small area such as 0.0042 does not show as 0.0.
+        txtRodArea.Text = Format(A, "#,##0.0000")
 
         'Size 1
         If A <= 0.00263 Then 'Size 1
@@ -410,9 +409,8 @@ Partial Public Class tRod
         F = CDbl(txtLoadstress.Text) * 9.81
         P = 0 + F / A
         txtStressActual.Text = Format(P, "#,##0.0")
-        ' The comparison uses the rounded display text, not P. So 62.04 shows as 62.0 and gives no
-        ' warning, while 62.06 shows as 62.1 and does.
-        If CDbl(txtStressActual.Text) > 62 Then
+        ' The comparison uses P, not the rounded display text, so 62.04 (shown as 62.0) warns too.
+        If P > 62 Then
             MsgBox("For steel rod, Tensile stress is greater than maximum allowable stress of 62 MPa (N/mm" & Chr(178) & ") for general service application!", MsgBoxStyle.Exclamation, "Result Alert")
 
         End If

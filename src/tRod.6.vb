@@ -43,7 +43,7 @@ Partial Public Class tRod
 		txtStressActual.Text = Format(Stress, "#,##0.0")
 
 		' This limit matches the 9000 psi general-service default that IP_Unit puts in cboStress.
-		If txtStressActual.Text > 9000 Then
+		If Stress > 9000 Then
 			MsgBox("For steel rod, Tensile stress is greater than maximum allowable stress of 9000 psi for general service application!", 0 + 48, "Result Alert")
 		End If
 	End Sub
@@ -409,7 +409,7 @@ Partial Public Class tRod
 			End If
 
 			' save button show if info completed
-			PicSaveStressLoad.Visible = True
+			PicSaveStressLoad.Visible = (txtStressActual.Text <> "")
 		End If
 		If btnCalcStress.Text = "calc Load" Then
 
@@ -420,7 +420,7 @@ Partial Public Class tRod
 			End If
 
 			' save button show if info completed
-			PicSaveStressLoad.Visible = True
+			PicSaveStressLoad.Visible = (txtLoadstress.Text <> "")
 		End If
 
 	End Sub
@@ -535,13 +535,17 @@ Partial Public Class tRod
 		Dim answer As Integer
 		answer = MsgBox("Thank you for using FieldCalc software." & vbCrLf & "for more, visit www.fieldcalc.example" & vbCrLf & vbCrLf & "EXIT now?", vbQuestion + vbYesNo, "Exit")
 		If answer = vbYes Then
+			ExitConfirmed = True
 			System.Windows.Forms.Application.Exit()
 		End If
 	End Sub
+	' Set once the exit menu item is answered Yes, so that OnClosing does not ask again.
+	Private ExitConfirmed As Boolean
 	'	Called on both control menuitem and X button
 	Protected Overrides Sub OnClosing(ByVal e As CancelEventArgs)
 
 		' EXIT from UI control with msg
+		If ExitConfirmed Then Exit Sub
 		Dim answer As Integer
 		answer = MsgBox("Thank you for using FieldCalc software." & vbCrLf & "for more, visit www.fieldcalc.example" & vbCrLf & vbCrLf & "EXIT now?", vbQuestion + vbYesNo, "Exit")
 		If answer = vbNo Then
@@ -579,6 +583,8 @@ Partial Public Class tRod
 		g.DrawLine(p, 202, 0, 202, 126)
 
 		g.DrawLine(p, 0, 126, 202, 126)
+		whiteDash.Dispose()
+		p.Dispose()
 
 	End Sub
 	' -> F_ModUnit

@@ -43,30 +43,35 @@ Partial Public Class tRod
         dsave.txtFileName.Text = "tRodresult1"
 
         If dsave.ShowDialog() = DialogResult.OK Then
-            ' FileMode.Create overwrites an existing file of this name without asking.
-            Dim savepath As String = dsave.txtSaveIn.Text & "\" & dsave.txtFileName.Text & ".txt"
+            Try
+                ' FileMode.Create overwrites an existing file of this name without asking.
+                Dim savepath As String = dsave.txtSaveIn.Text & "\" & dsave.txtFileName.Text & ".txt"
 
-            Dim outfile As New FileStream(savepath, FileMode.Create, FileAccess.Write)
+                Dim outfile As New FileStream(savepath, FileMode.Create, FileAccess.Write)
 
-            Dim sw As New StreamWriter(outfile)
-            sw.WriteLine("Threaded Hanger Rod Calculations")
-            sw.WriteLine("")
-            ' The report is built from the form's label captions, so changing a caption changes
-            ' the saved text.
-            sw.WriteLine(Label3.Text & txtLoad.Text & " " & Label4.Text & " x " & txtSF.Text & " " & Label6.Text & txtLoadAll.Text & " " & Label7.Text)
-            sw.WriteLine(Label8.Text & lblStress.Text)
-            sw.WriteLine(Label12.Text & txtRodArea.Text & " " & Label13.Text)
-            sw.WriteLine("")
-            sw.WriteLine("Selected Threaded Rod Size:")
-            sw.WriteLine(Label2.Text & " = " & lblRodSize.Text)
-            sw.WriteLine(Label14.Text & " = " & txtRootArea.Text & " " & Label15.Text)
-            sw.WriteLine("___________")
-            sw.WriteLine("tRod 2.0 (free) developed by Northwind Tools")
-            sw.WriteLine("http://www.northwindtools.example")
-            ' The month name follows the current culture.
-            sw.WriteLine(Format(Now, "dd MMMM yyyy"))
-            sw.Close()
-            outfile.Close()
+                Dim sw As New StreamWriter(outfile)
+                sw.WriteLine("Threaded Hanger Rod Calculations")
+                sw.WriteLine("")
+                ' The report is built from the form's label captions, so changing a caption changes
+                ' the saved text.
+                sw.WriteLine(Label3.Text & txtLoad.Text & " " & Label4.Text & " x " & txtSF.Text & " " & Label6.Text & txtLoadAll.Text & " " & Label7.Text)
+                sw.WriteLine(Label8.Text & lblStress.Text)
+                sw.WriteLine(Label12.Text & txtRodArea.Text & " " & Label13.Text)
+                sw.WriteLine("")
+                sw.WriteLine("Selected Threaded Rod Size:")
+                sw.WriteLine(Label2.Text & " = " & lblRodSize.Text)
+                sw.WriteLine(Label14.Text & " = " & txtRootArea.Text & " " & Label15.Text)
+                sw.WriteLine("___________")
+                sw.WriteLine("tRod 2.0 (free) developed by Northwind Tools")
+                sw.WriteLine("http://www.northwindtools.example")
+                ' The month name follows the current culture.
+                sw.WriteLine(Format(Now, "dd MMMM yyyy"))
+                sw.Close()
+                outfile.Close()
+            Catch ex As Exception
+                ' A folder without write access or a file name that is not a valid path ends here.
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "file save error")
+            End Try
         End If
 
     End Sub
@@ -88,49 +93,56 @@ Partial Public Class tRod
         Dim dsave As New frmSaveDialog
         dsave.txtFileName.Text = "tRodresult1"
         If dsave.ShowDialog() = DialogResult.OK Then
-            Dim savepath As String = dsave.txtSaveIn.Text & "\" & dsave.txtFileName.Text & ".txt"
+            Try
+                Dim savepath As String = dsave.txtSaveIn.Text & "\" & dsave.txtFileName.Text & ".txt"
 
-            Dim outfile As New FileStream(savepath, FileMode.Create, FileAccess.Write)
+                Dim outfile As New FileStream(savepath, FileMode.Create, FileAccess.Write)
 
-            Dim sw As New StreamWriter(outfile)
-            sw.WriteLine("Threaded Hanger Rod Calculations")
-            sw.WriteLine("")
+                Dim sw As New StreamWriter(outfile)
+                sw.WriteLine("Threaded Hanger Rod Calculations")
+                sw.WriteLine("")
 
-            ' If the caption matches neither mode, only the header and footer are written.
-            If btnCalcStress.Text = "calc Stress" Then
-                sw.WriteLine("Selected rod diameter =" & lblcboSelectedString.Text & " " & Label18.Text)
-                sw.WriteLine(Label1.Text & txtRootstress.Text & " " & Label19.Text)
-                sw.WriteLine(lblLoadStress.Text & txtLoadstress.Text & " " & Label20.Text)
-                sw.WriteLine(lblActualStress.Text & txtStressActual.Text & " " & Label21.Text)
-            End If
-            ' The two stress/load lines are swapped from stress mode so that the input value comes
-            ' before the computed one.
-            If btnCalcStress.Text = "calc Load" Then
-                sw.WriteLine("Selected rod diameter =" & lblcboSelectedString.Text & " " & Label18.Text)
-                sw.WriteLine(Label1.Text & txtRootstress.Text & " " & Label19.Text)
-                sw.WriteLine(lblActualStress.Text & txtStressActual.Text & " " & Label21.Text)
-                sw.WriteLine(lblLoadStress.Text & txtLoadstress.Text & " " & Label20.Text)
-            End If
-            sw.WriteLine("___________")
-            sw.WriteLine("tRod 2.0 (free) developed by Northwind Tools")
-            sw.WriteLine("http://www.northwindtools.example")
-            sw.WriteLine(Format(Now, "dd MMMM yyyy"))
-            sw.Close()
-            outfile.Close()
+                ' If the caption matches neither mode, only the header and footer are written.
+                If btnCalcStress.Text = "calc Stress" Then
+                    sw.WriteLine("Selected rod diameter =" & lblcboSelectedString.Text & " " & Label18.Text)
+                    sw.WriteLine(Label1.Text & txtRootstress.Text & " " & Label19.Text)
+                    sw.WriteLine(lblLoadStress.Text & txtLoadstress.Text & " " & Label20.Text)
+                    sw.WriteLine(lblActualStress.Text & txtStressActual.Text & " " & Label21.Text)
+                End If
+                ' The two stress/load lines are swapped from stress mode so that the input value comes
+                ' before the computed one.
+                If btnCalcStress.Text = "calc Load" Then
+                    sw.WriteLine("Selected rod diameter =" & lblcboSelectedString.Text & " " & Label18.Text)
+                    sw.WriteLine(Label1.Text & txtRootstress.Text & " " & Label19.Text)
+                    sw.WriteLine(lblActualStress.Text & txtStressActual.Text & " " & Label21.Text)
+                    sw.WriteLine(lblLoadStress.Text & txtLoadstress.Text & " " & Label20.Text)
+                End If
+                sw.WriteLine("___________")
+                sw.WriteLine("tRod 2.0 (free) developed by Northwind Tools")
+                sw.WriteLine("http://www.northwindtools.example")
+                sw.WriteLine(Format(Now, "dd MMMM yyyy"))
+                sw.Close()
+                outfile.Close()
+            Catch ex As Exception
+                ' A folder without write access or a file name that is not a valid path ends here.
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "file save error")
+            End Try
         End If
 
     End Sub
 
+    ' The unit file is kept in the user's application data folder, made if it is missing, which a
+    ' normal user may write to, unlike the root of the drive.
+    Private ReadOnly UnitFile As String = Path.Combine(Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)).FullName, "tRod.dat")
+
     Private Sub Read_UnitFile()
         Dim line As String
 
-        ' A leading backslash roots the path at the current drive, not the program folder, so
-        ' every session shares one unit file per drive.
-        If File.Exists("\tRod.dat") Then
+        If File.Exists(UnitFile) Then
 
             Try
                 ' Create an instance of StreamReader to read from a file
-                Dim fsin = File.OpenRead("\tRod.dat")
+                Dim fsin = File.OpenRead(UnitFile)
                 Dim sr As New StreamReader(fsin, System.Text.Encoding.ASCII)
 
                 sr.BaseStream.Seek(0, SeekOrigin.Begin)
@@ -169,7 +181,7 @@ Partial Public Class tRod
     Private Sub Load_UnitFile()
 
         Try
-            If File.Exists("\tRod.dat") Then
+            If File.Exists(UnitFile) Then
                 ' Read_UnitFile checks for the file again, so it returns without doing anything if
                 ' the file disappears in between.
                 Read_UnitFile()
@@ -177,7 +189,7 @@ Partial Public Class tRod
 
 
                 'create the tRod.dat file 
-                Dim outfile As New FileStream("\tRod.dat", FileMode.Create, FileAccess.Write)
+                Dim outfile As New FileStream(UnitFile, FileMode.Create, FileAccess.Write)
                 Dim sw As New StreamWriter(outfile)
 
                 ' A new file defaults to "IP". Because that is not "SI", the read that follows
@@ -203,12 +215,12 @@ Partial Public Class tRod
         Try
             ' If the file is absent, nothing is written and no message appears. Only Load_UnitFile
             ' creates it.
-            If File.Exists("\tRod.dat") Then
+            If File.Exists(UnitFile) Then
 
                 'NOTE: we don't cater for prompt of overwriting
                 'because we known the *.dat was existed before
                 'e.g. from Read_UnitsFile subroutine
-                Dim outfile As New FileStream("\tRod.dat", FileMode.Create, FileAccess.Write)
+                Dim outfile As New FileStream(UnitFile, FileMode.Create, FileAccess.Write)
 
 
                 Dim sw As New StreamWriter(outfile)

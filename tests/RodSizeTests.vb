@@ -27,7 +27,7 @@ Public Class RodSizeTests
         Start("IP")
         Assert.Empty(Size("1000", "2", "20000"))
         Assert.Equal("2,000.0", f.txtLoadAll.Text)
-        Assert.Equal("0.1", f.txtRodArea.Text)
+        Assert.Equal("0.1000", f.txtRodArea.Text)
         Assert.Equal("0.4375", f.txtRodSize.Text)
         Assert.Equal("0.1063", f.txtRootArea.Text)
         Assert.Equal("0.4375 in (Size 7/16)", f.lblRodSize.Text)

@@ -6,26 +6,31 @@ Public Class SaveAndMenuTests
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
+        Directory.CreateDirectory(Folder & "/taken.txt") ' a folder where the file "taken" would go
         File.Delete(Result)
     End Sub
 
-    ''' <summary>Saves through the Save As form into the Public folder.</summary>
-    Private Shared Sub SaveInPublic(box As Form)
-        Dim d As frmSaveDialog = box
-        d.lstSubFolderName.SelectedItem = "Public"
-        Click(d.PictureBox2)
-    End Sub
+    ''' <summary>Saves through the Save As form into the Public folder under this file name.</summary>
+    Private Shared Function SaveInPublic(name As String) As Action(Of Form)
+        Return Sub(box)
+                   Dim d As frmSaveDialog = box
+                   d.lstSubFolderName.SelectedItem = "Public"
+                   d.txtFileName.Text = name
+                   Click(d.PictureBox2)
+               End Sub
+    End Function
 
     <Fact>
     Public Sub SavesTheRodSize()
         Start("SI")
         Size("500", "3", "100")
-        Answer(Sub() Click(f.PicSaveSize), AddressOf SaveInPublic)
+        Answer(Sub() Click(f.PicSaveSize), SaveInPublic("tRodresult1"))
         Dim lines = File.ReadAllLines(Result)
         Assert.Equal({"Threaded Hanger Rod Calculations", "", "Load =500 kg x 3 SF =1,500.0 kg",
                       "Allowable Tensile Stress =100 MPa (N/mm²)", "Tensile area required =147.2 mm²", "",
                       "Selected Threaded Rod Size:", "Nominal diameter = 16 mm (M16)", "Tensile area = 156.7 mm²"}, lines.Take(9))
         Assert.Equal(Format(Now, "dd MMMM yyyy"), lines.Last())
+        Assert.StartsWith("file save error: ", Answer(Sub() Click(f.PicSaveSize), SaveInPublic("taken")).Single())
     End Sub
 
     <Fact>
@@ -34,9 +39,10 @@ Public Class SaveAndMenuTests
         f.btnCalc.PerformClick()
         f.btnLoad.PerformClick()
         f.btnCalcStress.PerformClick()
-        Answer(Sub() Click(f.PicSaveStressLoad), AddressOf SaveInPublic)
+        Answer(Sub() Click(f.PicSaveStressLoad), SaveInPublic("tRodresult1"))
         Assert.Equal({"Selected rod diameter =9/16 in", "Tensile area =0.182 in²", "Allowable Stress =9000 psi", "Max. Load =1,638.0 lb"},
                      File.ReadAllLines(Result).Skip(2).Take(4))
+        Assert.StartsWith("file save error: ", Answer(Sub() Click(f.PicSaveStressLoad), SaveInPublic("taken")).Single())
     End Sub
 
     <Fact>
@@ -93,5 +99,9 @@ Public Class SaveAndMenuTests
         said = Answer(AddressOf f.MenuItem1.PerformClick, Sub(box) Press(box, "No"))
         Assert.StartsWith("Exit: Thank you", said.Single())
         Assert.True(f.Visible)
+        said = Answer(AddressOf f.MenuItem1.PerformClick, Sub(box) Press(box, "Yes"))
+        Assert.StartsWith("Exit: Thank you", said.Single())
+        Assert.False(f.Visible)
+        Application.DoEvents() ' takes the quit message that Application.Exit posts, so later tests' boxes run
     End Sub
 End Class

@@ -7,7 +7,7 @@ Imports System.Reflection
 ''' a control's Click as a mouse click would.
 ''' </summary>
 Public Module Ui
-    Public Const UnitFile As String = "/tRod.dat"
+    Public ReadOnly UnitFile As String = Path.Combine(Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)).FullName, "tRod.dat")
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     ''' <summary>
