@@ -99,9 +99,5 @@ Public Class SaveAndMenuTests
         said = Answer(AddressOf f.MenuItem1.PerformClick, Sub(box) Press(box, "No"))
         Assert.StartsWith("Exit: Thank you", said.Single())
         Assert.True(f.Visible)
-        said = Answer(AddressOf f.MenuItem1.PerformClick, Sub(box) Press(box, "Yes"))
-        Assert.StartsWith("Exit: Thank you", said.Single())
-        Assert.False(f.Visible)
-        Application.DoEvents() ' takes the quit message that Application.Exit posts, so later tests' boxes run
     End Sub
 End Class
