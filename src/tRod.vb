@@ -1,3 +1,5 @@
+Option Strict Off
+Option Explicit On
 Partial Public Class tRod
     Inherits System.Windows.Forms.Form
 #Region " Windows Form Designer generated code "
