@@ -130,7 +130,7 @@ Public Class frmSaveDialog
         Try
             ' lblNosItem holds the history count as text. Count - 1 is the last entry, the folder
             ' just stepped out of.
-            Dim intnos As Integer = 0 + Me.lblNosItem.Text - 1
+            Dim intnos As Integer = Me.lblNosItem.Text - 1
             Me.lstFolderHistory.Items.RemoveAt(intnos)
             Me.lblNosItem.Text = Me.lstFolderHistory.Items.Count
             ' PictureBox1 is the up button, hidden when only the root is left in history.
@@ -223,7 +223,7 @@ Public Class frmSaveDialog
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         ' Count - 2 is the parent of the current folder. Example: with history [C:\Users,
         ' C:\Users\Bob], the count 2 gives index 0.
-        Dim intnos As Integer = 0 + Me.lblNosItem.Text - 2
+        Dim intnos As Integer = Me.lblNosItem.Text - 2
         Me.lstFolderHistory.SelectedIndex = intnos
         Me.txtSaveIn.Text = Me.lstFolderHistory.SelectedItem
 
@@ -273,7 +273,7 @@ Public Class frmSaveDialog
     Private Sub VScrollBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VScrollBar1.ValueChanged
         ' The user can reach at most Maximum - LargeChange + 1 = 125 - 50 + 1 = 76, so Panel1
         ' shifts up by 0 to 76 pixels.
-        Me.Panel1.Top = 0 - VScrollBar1.Value
+        Me.Panel1.Top = -VScrollBar1.Value
 
 
     End Sub

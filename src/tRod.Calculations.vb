@@ -53,17 +53,17 @@ Partial Public Class tRod
         P = txtLoad.Text
         SF = txtSF.Text
         S = txtStress.Text
-        F = 0 + (P * SF)
+        F = P * SF
         txtLoadAll.Text = Format(F, "#,##0.0")
 
         'Display results in logo bar
 
-        lblLoad.Text = 0 + CDbl(txtLoadAll.Text) & " lb"
-        lblStress.Text = 0 + CDbl(txtStress.Text) & " psi"
+        lblLoad.Text = CDbl(txtLoadAll.Text) & " lb"
+        lblStress.Text = CDbl(txtStress.Text) & " psi"
 
 
         ' The check above keeps S above zero before this division.
-        A = 0 + F / S 'Calculate RodSize
+        A = F / S 'Calculate RodSize
         ' Four decimals, so a small area such as 0.0042 does not show as 0.0.
         txtRodArea.Text = Format(A, "#,##0.0000")
 
@@ -407,7 +407,7 @@ Partial Public Class tRod
         ' 9.81 converts kilograms to newtons. Example: 1,000 kg gives 9,810 N, and over 157 mm²
         ' that is 62.5 MPa, which triggers the warning below.
         F = CDbl(txtLoadstress.Text) * 9.81
-        P = 0 + F / A
+        P = F / A
         txtStressActual.Text = Format(P, "#,##0.0")
         ' The comparison uses P, not the rounded display text, so 62.04 (shown as 62.0) warns too.
         If P > 62 Then

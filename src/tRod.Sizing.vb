@@ -105,23 +105,21 @@ Partial Public Class tRod
 			Exit Sub
 		End If
 
-		Dim L As Double
 		Dim Load As Double = txtLoad.Text
 		Dim W As Double
 		Dim SF As Double = txtSF.Text
 		Dim T As Double = txtStress.Text
 		Dim A As Double
 
-		' L is never assigned here, so it stays 0 and adds nothing to the sums it appears in.
-		W = L + Load * SF
+		W = Load * SF
 		txtLoadAll.Text = Format(W, "#,##0.0")
-		lblLoad.Text = L + txtLoadAll.Text & " kg"
-		lblStress.Text = L + txtStress.Text & " MPa (N/mm" & Chr(178) & ")"
+		lblLoad.Text = CDbl(txtLoadAll.Text) & " kg"
+		lblStress.Text = CDbl(txtStress.Text) & " MPa (N/mm" & Chr(178) & ")"
 
 		' Area follows from the design load in kg times 9.81 to give newtons, divided by the
 		' stress in MPa, which is N/mm², so A comes out in mm². Example: load 500, SF 3 gives W =
 		' 1500 kg, 14,715 N; at 100 MPa A = 147.15 mm², which falls in the M16 band.
-		A = L + W * 9.81 / T '-->MPa=N/mm2
+		A = W * 9.81 / T '-->MPa=N/mm2
 		txtRodArea.Text = Format(A, "#,##0.0")
 		' Each band runs from the previous root area (exclusive) up to this size's root area
 		' (inclusive), so the chosen thread's root area is never below A. The bands are contiguous

@@ -38,7 +38,7 @@ Partial Public Class tRod
 		Area = txtRootstress.Text
 		Load = txtLoadstress.Text
 		' Example: 100 lb on a 1/2 in rod (0.1419 in²) gives 100 / 0.1419 = 704.7 psi.
-		Stress = 0 + (Load / Area)
+		Stress = Load / Area
 
 		txtStressActual.Text = Format(Stress, "#,##0.0")
 
@@ -78,7 +78,7 @@ Partial Public Class tRod
 		Area = txtRootstress.Text
 		Stress = txtStressActual.Text
 		'Reference: Multiplying Rule: Divisible by 9.81 
-		Load_kg = 0 + (Stress * Area / 9.81)
+		Load_kg = Stress * Area / 9.81
 
 		' Example: 62 MPa on M10 (58 mm²) gives 3596 N, and 3596 / 9.81 is shown as 366.6.
 		txtLoadstress.Text = Format(Load_kg, "#,##0.0")
@@ -113,7 +113,7 @@ Partial Public Class tRod
 		Area = txtRootstress.Text
 		Stress = txtStressActual.Text
 		' Example: 9000 psi × 0.1419 in² = 1277.1 lb.
-		Load_lbm = 0 + (Stress * Area)
+		Load_lbm = Stress * Area
 
 		txtLoadstress.Text = Format(Load_lbm, "#,##0.0")
 	End Sub
