@@ -17,9 +17,8 @@ Partial Public Class tRod
 		On Error Resume Next
 
 		If txtRootstress.Text <= 0 Then
-			' 0 + 32 gives an OK button with the question icon. The box text is then selected so
-			' the user can type over it.
-			MsgBox("Invalid Input - Tensile Area must be > 0!", 0 + 32, "input error")
+			' The box text is then selected so the user can type over it.
+			MsgBox("Invalid Input - Tensile Area must be > 0!", MsgBoxStyle.Question, "input error")
 			txtRootstress.Focus()
 			txtRootstress.SelectionStart = 0
 			txtRootstress.SelectionLength = Len(txtRootstress.Text)
@@ -27,7 +26,7 @@ Partial Public Class tRod
 		End If
 
 		If txtLoadstress.Text <= 0 Then
-			MsgBox("Invalid Input - Load must be > 0!", 0 + 32, "input error")
+			MsgBox("Invalid Input - Load must be > 0!", MsgBoxStyle.Question, "input error")
 			txtLoadstress.Focus()
 			txtLoadstress.SelectionStart = 0
 			txtLoadstress.SelectionLength = Len(txtLoadstress.Text)
@@ -44,7 +43,7 @@ Partial Public Class tRod
 
 		' This limit matches the 9000 psi general-service default that IP_Unit puts in cboStress.
 		If Stress > 9000 Then
-			MsgBox("For steel rod, Tensile stress is greater than maximum allowable stress of 9000 psi for general service application!", 0 + 48, "Result Alert")
+			MsgBox("For steel rod, Tensile stress is greater than maximum allowable stress of 9000 psi for general service application!", MsgBoxStyle.Exclamation, "Result Alert")
 		End If
 	End Sub
 	''' <summary>
@@ -58,7 +57,7 @@ Partial Public Class tRod
 		On Error Resume Next
 
 		If txtRootstress.Text <= 0 Then
-			MsgBox("Invalid Input - Tensile Area must be > 0!", 0 + 32, "input error")
+			MsgBox("Invalid Input - Tensile Area must be > 0!", MsgBoxStyle.Question, "input error")
 			txtRootstress.Focus()
 			txtRootstress.SelectionStart = 0
 			txtRootstress.SelectionLength = Len(txtRootstress.Text)
@@ -66,7 +65,7 @@ Partial Public Class tRod
 		End If
 
 		If txtStressActual.Text <= 0 Then
-			MsgBox("Invalid Input - Stress must be > 0!", 0 + 32, "input error")
+			MsgBox("Invalid Input - Stress must be > 0!", MsgBoxStyle.Question, "input error")
 			txtStressActual.Focus()
 			txtStressActual.SelectionStart = 0
 			txtStressActual.SelectionLength = Len(txtStressActual.Text)
@@ -94,7 +93,7 @@ Partial Public Class tRod
 		On Error Resume Next
 
 		If txtRootstress.Text <= 0 Then
-			MsgBox("Invalid Input - Tensile Area must be > 0!", 0 + 32, "input error")
+			MsgBox("Invalid Input - Tensile Area must be > 0!", MsgBoxStyle.Question, "input error")
 			txtRootstress.Focus()
 			txtRootstress.SelectionStart = 0
 			txtRootstress.SelectionLength = Len(txtRootstress.Text)
@@ -102,7 +101,7 @@ Partial Public Class tRod
 		End If
 
 		If txtStressActual.Text <= 0 Then
-			MsgBox("Invalid Input - Stress must be > 0!", 0 + 32, "input error")
+			MsgBox("Invalid Input - Stress must be > 0!", MsgBoxStyle.Question, "input error")
 			txtStressActual.Focus()
 			txtStressActual.SelectionStart = 0
 			txtStressActual.SelectionLength = Len(txtStressActual.Text)
@@ -375,21 +374,21 @@ Partial Public Class tRod
 
 		' Tips for different unit
 		If MenuItem4.Checked = True Then
-			MsgBox("(1) For fire-rated service, 6 Mpa (N/mm" & Chr(178) & ") for 180-240 mins fire resistance; 10 Mpa (N/mm" & Chr(178) & ") for 60-120 mins (Singapore Fire Code states this requirement); 18 Mpa (N/mm" & Chr(178) & ") for 30 mins." & vbCrLf & vbCrLf & "(2) For general service, 62 Mpa (N/mm" & Chr(178) & ") based on an allowable tensile stress of 83 MPa reduced by 25% as per ASHRAE and MSS Standard SP-58 for steel rod.", 0 + 64, ".QZ Tips")
+			MsgBox("(1) For fire-rated service, 6 Mpa (N/mm" & Chr(178) & ") for 180-240 mins fire resistance; 10 Mpa (N/mm" & Chr(178) & ") for 60-120 mins (Singapore Fire Code states this requirement); 18 Mpa (N/mm" & Chr(178) & ") for 30 mins." & vbCrLf & vbCrLf & "(2) For general service, 62 Mpa (N/mm" & Chr(178) & ") based on an allowable tensile stress of 83 MPa reduced by 25% as per ASHRAE and MSS Standard SP-58 for steel rod.", MsgBoxStyle.Information, ".QZ Tips")
 		Else
-			MsgBox("(1) For fire-rated service, 850 psi (6 Mpa) for 180-240 mins fire resistance; 1450 psi (10 Mpa) for 60-120 mins (Singapore Fire Code states this requirement); 2600 psi (18 Mpa) for 30 mins." & vbCrLf & vbCrLf & "(2) For general service, 9000 psi (62 Mpa) based on an allowable tensile stress of 12000 psi (83 MPa) reduced by 25% as per ASHRAE and MSS Standard SP-58 for steel rod.", 0 + 64, ".QZ Tips")
+			MsgBox("(1) For fire-rated service, 850 psi (6 Mpa) for 180-240 mins fire resistance; 1450 psi (10 Mpa) for 60-120 mins (Singapore Fire Code states this requirement); 2600 psi (18 Mpa) for 30 mins." & vbCrLf & vbCrLf & "(2) For general service, 9000 psi (62 Mpa) based on an allowable tensile stress of 12000 psi (83 MPa) reduced by 25% as per ASHRAE and MSS Standard SP-58 for steel rod.", MsgBoxStyle.Information, ".QZ Tips")
 		End If
 	End Sub
 	Private Sub btnQnRootArea_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQnRootArea.Click
-		MsgBox("Tensile-stress area is the amount of force applied on the stress area of a threaded rod.", 0 + 64, ".QZ Tips")
+		MsgBox("Tensile-stress area is the amount of force applied on the stress area of a threaded rod.", MsgBoxStyle.Information, ".QZ Tips")
 	End Sub
 	Private Sub btnQnRodSize_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnQnRodSize.Click
 
 		' Tips for different unit
 		If MenuItem4.Checked = True Then
-			MsgBox("SI units: Based on ISO Metric Standard (M Series), diameter and tensile-stress area are for Coarse-Pitch threaded rod." & vbCrLf & vbCrLf & "Tensile stress area = (PI/4)*(d-0.938194p)^2" & vbCrLf & "where d = nominal diameter; p = thread pitch", 0 + 64, ".QZ Tips")
+			MsgBox("SI units: Based on ISO Metric Standard (M Series), diameter and tensile-stress area are for Coarse-Pitch threaded rod." & vbCrLf & vbCrLf & "Tensile stress area = (PI/4)*(d-0.938194p)^2" & vbCrLf & "where d = nominal diameter; p = thread pitch", MsgBoxStyle.Information, ".QZ Tips")
 		Else
-			MsgBox("IP units: Based on Unified National Standard (UNC series), diameter and tensile-stress area are for Coarse-Pitch threaded rod." & vbCrLf & vbCrLf & "Tensile stress area = (PI/4)*(d-(0.9743/n))^2" & vbCrLf & "where d = nominal diameter; n = threads per inch", 0 + 64, ".QZ Tips")
+			MsgBox("IP units: Based on Unified National Standard (UNC series), diameter and tensile-stress area are for Coarse-Pitch threaded rod." & vbCrLf & vbCrLf & "Tensile stress area = (PI/4)*(d-(0.9743/n))^2" & vbCrLf & "where d = nominal diameter; n = threads per inch", MsgBoxStyle.Information, ".QZ Tips")
 		End If
 	End Sub
 	''' <summary>
@@ -632,7 +631,7 @@ Partial Public Class tRod
 	Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
 		' about
 
-		MsgBox("tRod 2.0 (free)" & vbCrLf & vbCrLf & "by Jane Doe, PE, CE" & vbCrLf & Chr(169) & " 2009-2012 .QZ FieldCalc SD" & vbCrLf & vbCrLf & "Designed for PPC2003, WM5.0, WM6.0, WM6.5 and PC.", 0 + 0, "About")
+		MsgBox("tRod 2.0 (free)" & vbCrLf & vbCrLf & "by Jane Doe, PE, CE" & vbCrLf & Chr(169) & " 2009-2012 .QZ FieldCalc SD" & vbCrLf & vbCrLf & "Designed for PPC2003, WM5.0, WM6.0, WM6.5 and PC.", MsgBoxStyle.OkOnly, "About")
 	End Sub
 	Private Sub txtLoadstress_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLoadstress.TextChanged
 		' In stress mode an edited load makes the shown stress stale. In load mode this box is the
