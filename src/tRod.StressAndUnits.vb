@@ -568,22 +568,22 @@ Partial Public Class tRod
 
 		Dim g As Graphics = e.Graphics
 
-		Dim whiteDash As New Pen(Color.Red)
+		Dim redPen As New Pen(Color.Red)
 		' The border coordinates are fixed pixels and do not follow the panel if it is resized.
-		g.DrawLine(whiteDash, 0, 0, 0, 127)
-		g.DrawLine(whiteDash, 203, 0, 203, 127) '2
-		g.DrawLine(whiteDash, 0, 0, 203, 0)
-		g.DrawLine(whiteDash, 0, 127, 203, 127) '2
+		g.DrawLine(redPen, 0, 0, 0, 127)
+		g.DrawLine(redPen, 203, 0, 203, 127) '2
+		g.DrawLine(redPen, 0, 0, 203, 0)
+		g.DrawLine(redPen, 0, 127, 203, 127) '2
 
 		' to avoid shadow 
-		Dim p As New Pen(Color.Yellow)
+		Dim yellowPen As New Pen(Color.Yellow)
 
 		' These yellow lines sit one pixel inside the red right and bottom edges.
-		g.DrawLine(p, 202, 0, 202, 126)
+		g.DrawLine(yellowPen, 202, 0, 202, 126)
 
-		g.DrawLine(p, 0, 126, 202, 126)
-		whiteDash.Dispose()
-		p.Dispose()
+		g.DrawLine(yellowPen, 0, 126, 202, 126)
+		redPen.Dispose()
+		yellowPen.Dispose()
 
 	End Sub
 	' -> F_ModUnit
