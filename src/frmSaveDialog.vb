@@ -1,4 +1,3 @@
-Imports System.Drawing.Drawing2D
 Public Class frmSaveDialog
     Inherits System.Windows.Forms.Form
 
@@ -367,8 +366,7 @@ Public Class frmSaveDialog
 
     Public Function FolderExists(ByVal FolderPath As String) As Boolean
         Dim mFolder As New System.IO.DirectoryInfo(FolderPath)
-        Dim mExist As Boolean = mFolder.Exists
-        Return mExist
+        Return mFolder.Exists
     End Function
 
 

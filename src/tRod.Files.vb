@@ -1,4 +1,3 @@
-Imports System.Math
 Imports System.IO
 
 Partial Public Class tRod
