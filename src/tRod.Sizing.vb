@@ -33,18 +33,18 @@ Partial Public Class tRod
 		txtStress.Bounds = cboStress.Bounds
 		txtStress.Width = txtStress.Width - 14 'to clear corner of cboStress
 
-		Dim Y
-		Dim D
+		Dim SF
+		Dim Load
 		cboD.DropDownStyle = Windows.Forms.ComboBoxStyle.DropDownList
 		' Preset loads run from 100 to 5000 in steps of 100, which gives 50 entries.
-		For D = 100 To 5000 Step 100
-			cboLoad.Items.Add(D)
-		Next D
+		For Load = 100 To 5000 Step 100
+			cboLoad.Items.Add(Load)
+		Next Load
 		txtLoad.Text = 500
 		' Safety factors run from 1 to 5 in steps of 0.5, which gives 9 entries.
-		For Y = 1 To 5 Step 0.5
-			cboSF.Items.Add(Y)
-		Next Y
+		For SF = 1 To 5 Step 0.5
+			cboSF.Items.Add(SF)
+		Next SF
 		txtSF.Text = 3
 
 		Load_UnitFile()
